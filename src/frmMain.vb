@@ -84,22 +84,22 @@ Public Class frmMain
     ''' the restore boxes are not changed here.
     ''' </summary>
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Remove keeps only the first three characters, the drive root: "C:\Windows\system32"
-        ' gives "C:\". Only the Safari path depends on the Windows version; the others always use
-        ' the Documents and Settings layout.
-        Dim FFPath As String = Environment.SystemDirectory.Remove(3, Environment.SystemDirectory.Length - 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Mozilla\Firefox\Profiles"
+        ' Mid keeps only the first three characters, the drive root: "C:\Windows\system32"
+        ' gives "C:\"; an empty system directory, as under Mono, gives "". Only the Safari path
+        ' depends on the Windows version; the others always use the Documents and Settings layout.
+        Dim FFPath As String = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Mozilla\Firefox\Profiles"
         If System.IO.Directory.Exists(FFPath) = True Then
             chkFF.Enabled = True
         Else
             chkFF.Enabled = False
         End If
-        Dim GCPath As String = Environment.SystemDirectory.Remove(3, Environment.SystemDirectory.Length - 3) + "Documents and Settings\" + Environment.UserName + "\Local Settings\Application Data\Google\Chrome\User Data\Default"
+        Dim GCPath As String = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Local Settings\Application Data\Google\Chrome\User Data\Default"
         If System.IO.Directory.Exists(GCPath) = True Then
             chkGC.Enabled = True
         Else
             chkGC.Enabled = False
         End If
-        Dim OperaPath As String = Environment.SystemDirectory.Remove(3, Environment.SystemDirectory.Length - 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Opera\Opera"
+        Dim OperaPath As String = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Opera\Opera"
         If System.IO.Directory.Exists(OperaPath) = True Then
             chkOpera.Enabled = True
         Else
@@ -110,9 +110,9 @@ Public Class frmMain
         ' Major version below 6 uses Documents and Settings\...\Application Data; 6 and above uses
         ' Users\...\AppData\Roaming.
         If CDbl(OSVersion) < 6 Then
-            SafariPath = Environment.SystemDirectory.Remove(3, Environment.SystemDirectory.Length - 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Apple Computer\Safari"
+            SafariPath = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Apple Computer\Safari"
         Else
-            SafariPath = Environment.SystemDirectory.Remove(3, Environment.SystemDirectory.Length - 3) + "Users\" + Environment.UserName + "\AppData\Roaming\Apple Computer\Safari"
+            SafariPath = Mid(Environment.SystemDirectory, 1, 3) + "Users\" + Environment.UserName + "\AppData\Roaming\Apple Computer\Safari"
         End If
         If System.IO.Directory.Exists(SafariPath) = True Then
             chkSafari.Enabled = True
@@ -136,7 +136,7 @@ Public Class frmMain
                 BackgroundWorker1.ReportProgress(1)
                 BackgroundWorker1.ReportProgress(2)
                 Try
-                    Dim IEFavorites As String = Environment.SystemDirectory.Remove(3, Environment.SystemDirectory.Length - 3) + "Documents and Settings\" + Environment.UserName + "\Favorites"
+                    Dim IEFavorites As String = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Favorites"
                     ' The target is created first; CopyDirectory then merges into it with
                     ' overwrite on.
                     My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Internet Explorer\Favorites")
@@ -152,7 +152,7 @@ Public Class frmMain
                 BackgroundWorker1.ReportProgress(7)
                 BackgroundWorker1.ReportProgress(8)
                 Try
-                    Dim FFProfiles As String = Environment.SystemDirectory.Remove(3, Environment.SystemDirectory.Length - 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Mozilla\Firefox\Profiles"
+                    Dim FFProfiles As String = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Mozilla\Firefox\Profiles"
                     My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Mozilla Firefox\Profiles")
                     My.Computer.FileSystem.CopyDirectory(FFProfiles, txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Mozilla Firefox\Profiles", True)
                     BackgroundWorker1.ReportProgress(9)
@@ -166,7 +166,7 @@ Public Class frmMain
                 BackgroundWorker1.ReportProgress(13)
                 BackgroundWorker1.ReportProgress(14)
                 Try
-                    Dim GoogleChrome As String = Environment.SystemDirectory.Remove(3, Environment.SystemDirectory.Length - 3) + "Documents and Settings\" + Environment.UserName + "\Local Settings\Application Data\Google\Chrome\User Data\Default"
+                    Dim GoogleChrome As String = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Local Settings\Application Data\Google\Chrome\User Data\Default"
                     My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Google Chrome\Default")
                     My.Computer.FileSystem.CopyDirectory(GoogleChrome, txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Google Chrome\Default", True)
                     BackgroundWorker1.ReportProgress(15)
@@ -180,7 +180,7 @@ Public Class frmMain
                 BackgroundWorker1.ReportProgress(19)
                 BackgroundWorker1.ReportProgress(20)
                 Try
-                    Dim Opera As String = Environment.SystemDirectory.Remove(3, Environment.SystemDirectory.Length - 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Opera\Opera"
+                    Dim Opera As String = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Opera\Opera"
                     My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Opera")
                     My.Computer.FileSystem.CopyDirectory(Opera, txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Opera", True)
                     BackgroundWorker1.ReportProgress(21)
@@ -196,13 +196,13 @@ Public Class frmMain
                 Try
                     Dim OSVersion As String = Environment.OSVersion.Version.Major.ToString
                     If CDbl(OSVersion) < 6 Then
-                        Dim Safari As String = Environment.SystemDirectory.Remove(3, Environment.SystemDirectory.Length - 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Apple Computer\Safari"
+                        Dim Safari As String = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Apple Computer\Safari"
                         My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Apple Safari\Safari")
                         My.Computer.FileSystem.CopyDirectory(Safari, txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Apple Safari\Safari", True)
                         BackgroundWorker1.ReportProgress(27)
                         BackgroundWorker1.ReportProgress(28)
                     Else
-                        Dim Safari As String = Environment.SystemDirectory.Remove(3, Environment.SystemDirectory.Length - 3) + "Users\" + Environment.UserName + "\AppData\Roaming\Apple Computer\Safari"
+                        Dim Safari As String = Mid(Environment.SystemDirectory, 1, 3) + "Users\" + Environment.UserName + "\AppData\Roaming\Apple Computer\Safari"
                         My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Apple Safari\Safari")
                         My.Computer.FileSystem.CopyDirectory(Safari, txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Apple Safari\Safari", True)
                         BackgroundWorker1.ReportProgress(27)
@@ -219,7 +219,7 @@ Public Class frmMain
                 ' Restore reuses the backup codes except the second start code, which is 31 to 35,
                 ' one per browser.
                 BackgroundWorker1.ReportProgress(31)
-                Dim IEFavorites As String = Environment.SystemDirectory.Remove(3, Environment.SystemDirectory.Length - 3) + "Documents and Settings\" + Environment.UserName + "\Favorites\"
+                Dim IEFavorites As String = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Favorites\"
                 Try
                     ' Files are copied over the existing ones with overwrite on. Files not in the
                     ' backup are left in place. A backup folder without this subfolder makes the
@@ -236,7 +236,7 @@ Public Class frmMain
                 BackgroundWorker1.ReportProgress(7)
                 BackgroundWorker1.ReportProgress(32)
                 Try
-                    Dim FFProfiles As String = Environment.SystemDirectory.Remove(3, Environment.SystemDirectory.Length - 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Mozilla\Firefox\Profiles"
+                    Dim FFProfiles As String = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Mozilla\Firefox\Profiles"
                     ' Profile restore order: read the first profile folder's name, delete that
                     ' folder, copy the backed-up Profiles tree in, then rename the first folder
                     ' back to the saved name. The name must be read before the delete. With no
@@ -265,7 +265,7 @@ Public Class frmMain
                 BackgroundWorker1.ReportProgress(13)
                 BackgroundWorker1.ReportProgress(33)
                 Try
-                    Dim GoogleChrome As String = Environment.SystemDirectory.Remove(3, Environment.SystemDirectory.Length - 3) + "Documents and Settings\" + Environment.UserName + "\Local Settings\Application Data\Google\Chrome\User Data\Default"
+                    Dim GoogleChrome As String = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Local Settings\Application Data\Google\Chrome\User Data\Default"
                     My.Computer.FileSystem.CopyDirectory(txtRestorePath.Text + "\Google Chrome\Default", GoogleChrome, True)
                     BackgroundWorker1.ReportProgress(15)
                     BackgroundWorker1.ReportProgress(16)
@@ -278,7 +278,7 @@ Public Class frmMain
                 BackgroundWorker1.ReportProgress(19)
                 BackgroundWorker1.ReportProgress(34)
                 Try
-                    Dim Opera As String = Environment.SystemDirectory.Remove(3, Environment.SystemDirectory.Length - 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Opera\Opera"
+                    Dim Opera As String = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Opera\Opera"
                     My.Computer.FileSystem.CopyDirectory(txtRestorePath.Text + "\Opera", Opera, True)
                     BackgroundWorker1.ReportProgress(21)
                     BackgroundWorker1.ReportProgress(22)
@@ -293,12 +293,12 @@ Public Class frmMain
                 Try
                     Dim OSVersion As String = Environment.OSVersion.Version.Major.ToString
                     If CDbl(OSVersion) < 6 Then
-                        Dim Safari As String = Environment.SystemDirectory.Remove(3, Environment.SystemDirectory.Length - 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Apple Computer\Safari"
+                        Dim Safari As String = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Apple Computer\Safari"
                         My.Computer.FileSystem.CopyDirectory(txtRestorePath.Text + "\Apple Safari\Safari", Safari, True)
                         BackgroundWorker1.ReportProgress(27)
                         BackgroundWorker1.ReportProgress(28)
                     Else
-                        Dim Safari As String = Environment.SystemDirectory.Remove(3, Environment.SystemDirectory.Length - 3) + "Users\" + Environment.UserName + "\AppData\Roaming\Apple Computer\Safari"
+                        Dim Safari As String = Mid(Environment.SystemDirectory, 1, 3) + "Users\" + Environment.UserName + "\AppData\Roaming\Apple Computer\Safari"
                         My.Computer.FileSystem.CopyDirectory(txtRestorePath.Text + "\Apple Safari\Safari", Safari, True)
                         BackgroundWorker1.ReportProgress(27)
                         BackgroundWorker1.ReportProgress(28)
