@@ -22,6 +22,21 @@ Friend Module Ui
         Return dir
     End Function
 
+    Public ReadOnly Property Home As String = "Documents and Settings\" + Environment.UserName
+    Public ReadOnly Property FFProfiles As String = Home + "\Application Data\Mozilla\Firefox\Profiles"
+    Public ReadOnly Property ChromeDefault As String = Home + "\Local Settings\Application Data\Google\Chrome\User Data\Default"
+    Public ReadOnly Property OperaFolder As String = Home + "\Application Data\Opera\Opera"
+
+    ''' <summary>
+    ''' Creates folder, relative to the working directory, holding one file with text; returns
+    ''' that file's path.
+    ''' </summary>
+    Public Function Sample(folder As String, file As String, text As String) As String
+        Directory.CreateDirectory(folder)
+        IO.File.WriteAllText(Path.Combine(folder, file), text)
+        Return Path.Combine(folder, file)
+    End Function
+
     ''' <summary>
     ''' Shows a fresh default frmMain, so that its Load reads the current working directory.
     ''' </summary>
@@ -57,12 +72,19 @@ Friend Module Ui
             End Sub
         timer.Start()
         click()
-        Dim deadline As Date = Now.AddSeconds(20)
-        While done IsNot Nothing AndAlso Not done() AndAlso Now < deadline
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        End While
+        If done IsNot Nothing Then PumpUntil(done)
         timer.Stop()
         Return seen
     End Function
+
+    ''' <summary>
+    ''' Pumps messages until done holds, for 20 s at most.
+    ''' </summary>
+    Public Sub PumpUntil(done As Func(Of Boolean))
+        Dim deadline As Date = Now.AddSeconds(20)
+        While Not done() AndAlso Now < deadline
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
 End Module
