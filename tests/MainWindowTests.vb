@@ -3,9 +3,8 @@ Public Class MainWindowTests
     <Fact>
     Public Sub StartEnablesTheBackupBoxOfEachBrowserWhoseFolderExists()
         NewWorkDir()
-        Dim user As String = Environment.UserName
-        Directory.CreateDirectory("Documents and Settings\" + user + "\Application Data\Mozilla\Firefox\Profiles")
-        Directory.CreateDirectory("Documents and Settings\" + user + "\Local Settings\Application Data\Google\Chrome\User Data\Default")
+        Directory.CreateDirectory(FFProfiles)
+        Directory.CreateDirectory(ChromeDefault)
         Dim main = NewMain()
         Assert.Equal("Bookmarks Backup", main.Text)
         Assert.True(main.chkFF.Enabled)
@@ -27,5 +26,19 @@ Public Class MainWindowTests
         Assert.True(modal)
         Assert.Equal({"About Bookmarks Backup"}, seen)
         Assert.False(Application.OpenForms.OfType(Of Bookmarks_Backup.frmAbout).Any())
+    End Sub
+
+    <Fact>
+    Public Sub LinkRunsTheHandlerOfItsTextFoundOnPath()
+        Dim dir = NewWorkDir()
+        Dim main = NewMain()
+        Dim handler = Path.Combine(dir, main.LinkLabel1.Text)
+        IO.File.WriteAllText(handler, "#!/bin/sh" + vbLf + "touch '" + dir + "/ran'" + vbLf)
+        Process.Start("chmod", "+x """ + handler + """").WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", dir + ":" + Environment.GetEnvironmentVariable("PATH"))
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(main.LinkLabel1, {New LinkLabelLinkClickedEventArgs(main.LinkLabel1.Links(0))})
+        PumpUntil(Function() IO.File.Exists(Path.Combine(dir, "ran")))
+        Assert.True(IO.File.Exists(Path.Combine(dir, "ran")))
     End Sub
 End Class
