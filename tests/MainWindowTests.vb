@@ -41,4 +41,15 @@ Public Class MainWindowTests
         PumpUntil(Function() IO.File.Exists(Path.Combine(dir, "ran")))
         Assert.True(IO.File.Exists(Path.Combine(dir, "ran")))
     End Sub
+
+    <Fact>
+    Public Sub ExitEndsTheProgram()
+        ' End ends the whole process, so the program runs in a process of its own and xdotool
+        ' presses its Exit button (Alt+X); this process shows no window of that title meanwhile.
+        Forms.frmMain = Nothing
+        Dim app = Process.Start("mono", """" + Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "BookmarksBackup.exe") + """")
+        Process.Start("xdotool", "search --sync --name ""^Bookmarks Backup$"" sleep 1 windowfocus %1 key alt+x").WaitForExit()
+        Assert.True(app.WaitForExit(20000))
+        Assert.Equal(0, app.ExitCode)
+    End Sub
 End Class
