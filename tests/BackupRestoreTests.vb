@@ -5,38 +5,32 @@
 Public Class BackupRestoreTests
 
     ''' <summary>
-    ''' Row texts and whether each row has an icon, from IE to Safari.
+    ''' The progress window's title, then its row texts and whether each row has an icon, from IE
+    ''' to Safari.
     ''' </summary>
     Private Shared Function Rows(p As frmProgress) As String()
-        Return {p.Label1.Text, p.Label2.Text, p.Label3.Text, p.Label4.Text, p.Label5.Text,
+        Return {p.Text, p.Label1.Text, p.Label2.Text, p.Label3.Text, p.Label4.Text, p.Label5.Text,
                 CStr(p.IEProgress.Image IsNot Nothing), CStr(p.FFProgress.Image IsNot Nothing), CStr(p.ChromeProgress.Image IsNot Nothing),
                 CStr(p.OperaProgress.Image IsNot Nothing), CStr(p.SafariProgress.Image IsNot Nothing)}
     End Function
 
-    Private Shared Function Idle(main As frmMain) As Func(Of Boolean)
-        Return Function() Not main.Progress.Enabled AndAlso Not main.BackgroundWorker1.IsBusy AndAlso Not Application.OpenForms.OfType(Of frmProgress).Any()
-    End Function
-
     ''' <summary>
-    ''' Clicks button, answers each message box with answer and OK, and pumps until the run is
-    ''' over. Returns the captions seen, then the progress title and rows when the window opened and
-    ''' at the completion message.
+    ''' Clicks button, answers the warning with answer and every other message box with OK, and
+    ''' pumps until the run is over. Returns the captions seen, then the progress rows when the
+    ''' window opened and at the completion message.
     ''' </summary>
     Private Shared Function Click(main As frmMain, button As Button, Optional answer As DialogResult = DialogResult.OK) As List(Of String)
         Dim atStart As String() = Nothing
         Dim atEnd As String() = Nothing
         Dim seen = Run(Sub() button.PerformClick(),
                        Sub(f)
-                           If f.Text = "Congratulations" Then
-                               Dim p = Application.OpenForms.OfType(Of frmProgress).Single()
-                               atEnd = {p.Text}.Concat(Rows(p)).ToArray()
-                           End If
+                           If f.Text = "Congratulations" Then atEnd = Rows(Application.OpenForms.OfType(Of frmProgress).Single())
                            f.DialogResult = If(f.Text = "Confirm", answer, DialogResult.OK)
                        End Sub,
                        Function()
                            Dim p = Application.OpenForms.OfType(Of frmProgress).SingleOrDefault()
-                           If atStart Is Nothing AndAlso p IsNot Nothing Then atStart = {p.Text}.Concat(Rows(p)).ToArray()
-                           Return Idle(main)()
+                           If atStart Is Nothing AndAlso p IsNot Nothing Then atStart = Rows(p)
+                           Return p Is Nothing AndAlso Not main.Progress.Enabled AndAlso Not main.BackgroundWorker1.IsBusy
                        End Function)
         If atStart IsNot Nothing Then seen.AddRange(atStart)
         If atEnd IsNot Nothing Then seen.AddRange(atEnd)
