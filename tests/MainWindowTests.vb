@@ -20,26 +20,25 @@ Public Class MainWindowTests
         Dim modal As Boolean = False
         Dim seen = Run(Sub() main.cmdAbout.PerformClick(),
                        Sub(f)
-                           modal = TypeOf f Is Bookmarks_Backup.frmAbout
-                           CType(f, Bookmarks_Backup.frmAbout).cmdOK.PerformClick()
+                           modal = TypeOf f Is frmAbout
+                           CType(f, frmAbout).cmdOK.PerformClick()
                        End Sub)
         Assert.True(modal)
         Assert.Equal({"About Bookmarks Backup"}, seen)
-        Assert.False(Application.OpenForms.OfType(Of Bookmarks_Backup.frmAbout).Any())
+        Assert.False(Application.OpenForms.OfType(Of frmAbout).Any())
     End Sub
 
     <Fact>
     Public Sub LinkRunsTheHandlerOfItsTextFoundOnPath()
         Dim dir = NewWorkDir()
         Dim main = NewMain()
-        Dim handler = Path.Combine(dir, main.LinkLabel1.Text)
-        IO.File.WriteAllText(handler, "#!/bin/sh" + vbLf + "touch '" + dir + "/ran'" + vbLf)
+        Dim handler = Sample(dir, main.LinkLabel1.Text, "#!/bin/sh" + vbLf + "touch '" + dir + "/ran'")
         Process.Start("chmod", "+x """ + handler + """").WaitForExit()
         Environment.SetEnvironmentVariable("PATH", dir + ":" + Environment.GetEnvironmentVariable("PATH"))
         GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
             Invoke(main.LinkLabel1, {New LinkLabelLinkClickedEventArgs(main.LinkLabel1.Links(0))})
-        PumpUntil(Function() IO.File.Exists(Path.Combine(dir, "ran")))
-        Assert.True(IO.File.Exists(Path.Combine(dir, "ran")))
+        PumpUntil(Function() File.Exists(Path.Combine(dir, "ran")))
+        Assert.True(File.Exists(Path.Combine(dir, "ran")))
     End Sub
 
     <Fact>

@@ -40,7 +40,7 @@ Friend Module Ui
     ''' <summary>
     ''' Shows a fresh default frmMain, so that its Load reads the current working directory.
     ''' </summary>
-    Public Function NewMain() As Bookmarks_Backup.frmMain
+    Public Function NewMain() As frmMain
         Forms.frmMain = Nothing
         Forms.frmMain.Show()
         Return Forms.frmMain
