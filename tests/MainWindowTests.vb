@@ -44,8 +44,10 @@ Public Class MainWindowTests
     <Fact>
     Public Sub ExitEndsTheProgram()
         ' End ends the whole process, so the program runs in a process of its own and xdotool
-        ' presses its Exit button (Alt+X); this process shows no window of that title meanwhile.
+        ' presses its Exit button (Alt+X); this process shows no window of that title meanwhile
+        ' (DoEvents sends the disposed window's end to the X server).
         Forms.frmMain = Nothing
+        Application.DoEvents()
         Dim app = Process.Start("mono", """" + Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "BookmarksBackup.exe") + """")
         Process.Start("xdotool", "search --sync --name ""^Bookmarks Backup$"" sleep 1 windowfocus %1 key alt+x").WaitForExit()
         Assert.True(app.WaitForExit(20000))
