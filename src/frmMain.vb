@@ -21,6 +21,9 @@ Public Class frmMain
         txtSavePath.Text = Browse.SelectedPath
     End Sub
     Private Sub cmdBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBackup.Click
+        ' A run that is pending or still busy is left to finish; starting a second one would make
+        ' RunWorkerAsync throw.
+        If Progress.Enabled Or BackgroundWorker1.IsBusy Then Exit Sub
         If chkIE.Checked = True Or chkFF.Checked = True Or chkGC.Checked = True Or chkOpera.Checked = True Or chkSafari.Checked = True Then
             ' Only emptiness is checked. A path that does not exist is created by the backup.
             If txtSavePath.Text <> "" Then
@@ -37,6 +40,7 @@ Public Class frmMain
         End If
     End Sub
     Private Sub cmdRestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRestore.Click
+        If Progress.Enabled Or BackgroundWorker1.IsBusy Then Exit Sub
         If chkIE2.Checked = True Or chkFF2.Checked = True Or chkGC2.Checked = True Or chkOpera2.Checked = True Or chkSafari2.Checked = True Then
             ' Only emptiness is checked. Missing browser subfolders under this path fail per
             ' browser during the restore.
@@ -317,7 +321,13 @@ Public Class frmMain
         frmProgress.Report()
     End Sub
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
-        ' Runs after DoWork ends, whether it finished or threw.
-        frmProgress.Completed()
+        ' Runs after DoWork ends, whether it finished or threw. A throw, such as a backup folder that
+        ' cannot be created, is shown as an error instead of the completion message.
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Exclamation, "Error")
+            frmProgress.Close()
+        Else
+            frmProgress.Completed()
+        End If
     End Sub
 End Class

@@ -49,6 +49,8 @@ Public Class BackupRestoreTests
         main.chkGC.Checked = True
         main.chkOpera.Checked = True
         main.txtSavePath.Text = Path.Combine(dir, "out")
+        ' Backup clicked again while the run is busy starts nothing.
+        AddHandler main.BackgroundWorker1.ProgressChanged, Sub() main.cmdBackup.PerformClick()
         Dim seen = Click(main, main.cmdBackup)
 
         Dim saved = Path.Combine(dir, "out") + "\Bookmarks Backup " + CStr(Today).Replace("/", "-")
