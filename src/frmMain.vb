@@ -11,7 +11,7 @@ Public Class frmMain
     ''' "Backup" as a restore.
     ''' </summary>
     Public ProcType As String
-    Public Percentage As Integer
+    Public StepCode As Integer
 
     Private Sub cmdBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBrowse.Click
         ' The dialog result is ignored. On Cancel, SelectedPath keeps its previous value, possibly
@@ -315,9 +315,9 @@ Public Class frmMain
         End If
     End Sub
     Private Sub BackgroundWorker1_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorker1.ProgressChanged
-        ' Percentage holds a step code, not a percent. It is stored before frmProgress.Report is
-        ' called. This handler runs on the UI thread.
-        Percentage = e.ProgressPercentage
+        ' ProgressPercentage carries a step code, not a percent. It is stored before
+        ' frmProgress.Report is called. This handler runs on the UI thread.
+        StepCode = e.ProgressPercentage
         frmProgress.Report()
     End Sub
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted

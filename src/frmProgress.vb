@@ -50,13 +50,13 @@ Public Class frmProgress
     End Sub
 
     ''' <summary>
-    ''' Percentage is a step code, not a percent. Codes 1 to 30 come in blocks of six per browser,
+    ''' Shows the step in frmMain.StepCode. Codes 1 to 30 come in blocks of six per browser,
     ''' in the order IE, Firefox, Chrome, Opera, Safari. Each code sets only the icon or only the
     ''' text, so a caller sends both codes of a pair. Any other value changes nothing but still
     ''' repaints.
     ''' </summary>
     Public Sub Report()
-        Select Case frmMain.Percentage
+        Select Case frmMain.StepCode
             Case 1
                 IEProgress.Image = My.Resources.Loading
             Case 2
