@@ -110,10 +110,9 @@ Public Class frmMain
             chkOpera.Enabled = False
         End If
         Dim SafariPath As String
-        Dim OSVersion As String = Environment.OSVersion.Version.Major.ToString
         ' Major version below 6 uses Documents and Settings\...\Application Data; 6 and above uses
         ' Users\...\AppData\Roaming.
-        If CDbl(OSVersion) < 6 Then
+        If Environment.OSVersion.Version.Major < 6 Then
             SafariPath = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Apple Computer\Safari"
         Else
             SafariPath = Mid(Environment.SystemDirectory, 1, 3) + "Users\" + Environment.UserName + "\AppData\Roaming\Apple Computer\Safari"
@@ -133,7 +132,7 @@ Public Class frmMain
             ' This is outside any Try, so a failure here ends DoWork and skips every browser.
             ' Creating an existing folder does not fail, so a second backup on the same day merges
             ' into the same folder and overwrites its files.
-            My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString)
+            My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent)
             If chkIE.Checked = True Then
                 ' Each browser reports fixed codes in pairs: start (1, 2), success (3, 4), failure
                 ' (5, 6). The other browsers follow in steps of six up to 30.
@@ -143,8 +142,8 @@ Public Class frmMain
                     Dim IEFavorites As String = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Favorites"
                     ' The target is created first; CopyDirectory then merges into it with
                     ' overwrite on.
-                    My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Internet Explorer\Favorites")
-                    My.Computer.FileSystem.CopyDirectory(IEFavorites, txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Internet Explorer\Favorites", True)
+                    My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent + "\Internet Explorer\Favorites")
+                    My.Computer.FileSystem.CopyDirectory(IEFavorites, txtSavePath.Text + "\Bookmarks Backup " + DateCurrent + "\Internet Explorer\Favorites", True)
                     BackgroundWorker1.ReportProgress(3)
                     BackgroundWorker1.ReportProgress(4)
                 Catch Er As Exception
@@ -157,8 +156,8 @@ Public Class frmMain
                 BackgroundWorker1.ReportProgress(8)
                 Try
                     Dim FFProfiles As String = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Mozilla\Firefox\Profiles"
-                    My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Mozilla Firefox\Profiles")
-                    My.Computer.FileSystem.CopyDirectory(FFProfiles, txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Mozilla Firefox\Profiles", True)
+                    My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent + "\Mozilla Firefox\Profiles")
+                    My.Computer.FileSystem.CopyDirectory(FFProfiles, txtSavePath.Text + "\Bookmarks Backup " + DateCurrent + "\Mozilla Firefox\Profiles", True)
                     BackgroundWorker1.ReportProgress(9)
                     BackgroundWorker1.ReportProgress(10)
                 Catch Er As Exception
@@ -171,8 +170,8 @@ Public Class frmMain
                 BackgroundWorker1.ReportProgress(14)
                 Try
                     Dim GoogleChrome As String = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Local Settings\Application Data\Google\Chrome\User Data\Default"
-                    My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Google Chrome\Default")
-                    My.Computer.FileSystem.CopyDirectory(GoogleChrome, txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Google Chrome\Default", True)
+                    My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent + "\Google Chrome\Default")
+                    My.Computer.FileSystem.CopyDirectory(GoogleChrome, txtSavePath.Text + "\Bookmarks Backup " + DateCurrent + "\Google Chrome\Default", True)
                     BackgroundWorker1.ReportProgress(15)
                     BackgroundWorker1.ReportProgress(16)
                 Catch Er As Exception
@@ -185,8 +184,8 @@ Public Class frmMain
                 BackgroundWorker1.ReportProgress(20)
                 Try
                     Dim Opera As String = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Opera\Opera"
-                    My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Opera")
-                    My.Computer.FileSystem.CopyDirectory(Opera, txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Opera", True)
+                    My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent + "\Opera")
+                    My.Computer.FileSystem.CopyDirectory(Opera, txtSavePath.Text + "\Bookmarks Backup " + DateCurrent + "\Opera", True)
                     BackgroundWorker1.ReportProgress(21)
                     BackgroundWorker1.ReportProgress(22)
                 Catch Er As Exception
@@ -198,17 +197,16 @@ Public Class frmMain
                 BackgroundWorker1.ReportProgress(25)
                 BackgroundWorker1.ReportProgress(26)
                 Try
-                    Dim OSVersion As String = Environment.OSVersion.Version.Major.ToString
-                    If CDbl(OSVersion) < 6 Then
+                    If Environment.OSVersion.Version.Major < 6 Then
                         Dim Safari As String = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Apple Computer\Safari"
-                        My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Apple Safari\Safari")
-                        My.Computer.FileSystem.CopyDirectory(Safari, txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Apple Safari\Safari", True)
+                        My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent + "\Apple Safari\Safari")
+                        My.Computer.FileSystem.CopyDirectory(Safari, txtSavePath.Text + "\Bookmarks Backup " + DateCurrent + "\Apple Safari\Safari", True)
                         BackgroundWorker1.ReportProgress(27)
                         BackgroundWorker1.ReportProgress(28)
                     Else
                         Dim Safari As String = Mid(Environment.SystemDirectory, 1, 3) + "Users\" + Environment.UserName + "\AppData\Roaming\Apple Computer\Safari"
-                        My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Apple Safari\Safari")
-                        My.Computer.FileSystem.CopyDirectory(Safari, txtSavePath.Text + "\Bookmarks Backup " + DateCurrent.ToString + "\Apple Safari\Safari", True)
+                        My.Computer.FileSystem.CreateDirectory(txtSavePath.Text + "\Bookmarks Backup " + DateCurrent + "\Apple Safari\Safari")
+                        My.Computer.FileSystem.CopyDirectory(Safari, txtSavePath.Text + "\Bookmarks Backup " + DateCurrent + "\Apple Safari\Safari", True)
                         BackgroundWorker1.ReportProgress(27)
                         BackgroundWorker1.ReportProgress(28)
                     End If
@@ -245,17 +243,17 @@ Public Class frmMain
                     ' folder, copy the backed-up Profiles tree in, then rename the first folder
                     ' back to the saved name. The name must be read before the delete. With no
                     ' profile folder, indexing (0) throws and the outer Catch reports 11 and 12.
-                    Dim FFProfileDir As String = My.Computer.FileSystem.GetDirectories(FFProfiles)(0).ToString
+                    Dim FFProfileDir As String = My.Computer.FileSystem.GetDirectories(FFProfiles)(0)
                     Dim FFProfileName As String = My.Computer.FileSystem.GetDirectoryInfo(FFProfileDir).Name
                     ' This is the same entry as FFProfileDir, since nothing changed in between.
                     ' Only this one profile is deleted; any other profile folders are overwritten
                     ' by the copy.
-                    My.Computer.FileSystem.DeleteDirectory(My.Computer.FileSystem.GetDirectories(FFProfiles)(0).ToString, FileIO.DeleteDirectoryOption.DeleteAllContents)
+                    My.Computer.FileSystem.DeleteDirectory(My.Computer.FileSystem.GetDirectories(FFProfiles)(0), FileIO.DeleteDirectoryOption.DeleteAllContents)
                     My.Computer.FileSystem.CopyDirectory(txtRestorePath.Text + "\Mozilla Firefox\Profiles", FFProfiles, True)
                     ' A failed rename is ignored, for example when the copied folder already has
                     ' that name. The restore still reports success.
                     Try
-                        My.Computer.FileSystem.RenameDirectory(My.Computer.FileSystem.GetDirectories(FFProfiles)(0).ToString, FFProfileName)
+                        My.Computer.FileSystem.RenameDirectory(My.Computer.FileSystem.GetDirectories(FFProfiles)(0), FFProfileName)
                     Catch
                     End Try
                     BackgroundWorker1.ReportProgress(9)
@@ -295,8 +293,7 @@ Public Class frmMain
                 BackgroundWorker1.ReportProgress(25)
                 BackgroundWorker1.ReportProgress(35)
                 Try
-                    Dim OSVersion As String = Environment.OSVersion.Version.Major.ToString
-                    If CDbl(OSVersion) < 6 Then
+                    If Environment.OSVersion.Version.Major < 6 Then
                         Dim Safari As String = Mid(Environment.SystemDirectory, 1, 3) + "Documents and Settings\" + Environment.UserName + "\Application Data\Apple Computer\Safari"
                         My.Computer.FileSystem.CopyDirectory(txtRestorePath.Text + "\Apple Safari\Safari", Safari, True)
                         BackgroundWorker1.ReportProgress(27)
